@@ -157,6 +157,7 @@ Public Class MainForm
                 LabelEquivalentTime.Text = "Equivalent time taken in a constant " & _
                     "gravitational field of strength g: " & _
                     Format(CalculateEquivalentTime(), "f") & " s"
+                Canvas.Dispose()
                 StopSimulation()
                 Exit Sub
             End If
