@@ -89,7 +89,7 @@ Public Class MainForm
         StartPoint.X = Xmargin + X * ScreenScaleFactor
         ' Screen Y falls as height rises. At 125 px per metre, a 1.7 m release starts about 212 px
         ' above row 600.
-        StartPoint.Y = Xmargin - (initialHeight + Y) * ScreenScaleFactor
+        StartPoint.Y = ScreenHeight - (initialHeight + Y) * ScreenScaleFactor
 
         LabelX.Text = "X: " & FormatNumber(X, decimalplaces, TriState.True) & " m"
         LabelY.Text = "Y: " & FormatNumber(Y, decimalplaces, TriState.True) & " m"
@@ -116,7 +116,7 @@ Public Class MainForm
         rect.X = Xmargin - radius * ScreenScaleFactor
         ' Puts the circle's lowest point on pixel row 600, matching the floor used for the path.
         ' For r = 5, the circle spans rows -650 to 600, so only its lower part shows.
-        rect.Y = Xmargin - 2 * radius * ScreenScaleFactor
+        rect.Y = ScreenHeight - 2 * radius * ScreenScaleFactor
 
         Canvas.DrawEllipse(Pens.DarkGray, rect)
 
@@ -166,13 +166,13 @@ Public Class MainForm
             clocktime = clocktime + dt
 
             EndPoint.X = Xmargin + X * ScreenScaleFactor
-            EndPoint.Y = Xmargin - (initialHeight + Y) * ScreenScaleFactor
+            EndPoint.Y = ScreenHeight - (initialHeight + Y) * ScreenScaleFactor
 
             Canvas.DrawLine(Pens.Blue, StartPoint, EndPoint)
 
             ' The next segment begins where this one ended, so the plotted path stays continuous.
             StartPoint.X = Xmargin + X * ScreenScaleFactor
-            StartPoint.Y = Xmargin - (initialHeight + Y) * ScreenScaleFactor
+            StartPoint.Y = ScreenHeight - (initialHeight + Y) * ScreenScaleFactor
 
         Next
 
