@@ -196,19 +196,15 @@ Public Class MainForm
     End Sub
 
     Private Function CalculateNextX() As Double
-        Dim nextX As Double
         ' Closed-form position, not step-by-step integration. At clocktime 0, X and Y are both 0.
         ' The body keeps the straight-line speed w(radius - initialHeight) while the station turns
         ' beneath it. It is evaluated at clocktime before that is advanced.
-        nextX = (radius - initialHeight) * (w * clocktime * Math.Cos(w * clocktime) - Math.Sin(w * clocktime))
-        Return nextX
+        Return (radius - initialHeight) * (w * clocktime * Math.Cos(w * clocktime) - Math.Sin(w * clocktime))
 
     End Function
 
     Private Function CalculateNextY() As Double
-        Dim nextY As Double
-        nextY = (initialHeight - radius) * (Math.Cos(w * clocktime) + w * clocktime * Math.Sin(w * clocktime) - 1)
-        Return nextY
+        Return (initialHeight - radius) * (Math.Cos(w * clocktime) + w * clocktime * Math.Sin(w * clocktime) - 1)
 
     End Function
 
@@ -221,9 +217,6 @@ Public Class MainForm
     End Sub
 
     Private Sub StopSimulation()
-        Dim StartPoint As New System.Drawing.Point
-        Dim EndPoint As New System.Drawing.Point
-
         TimerClock.Stop()
 
         Canvas = Graphics.FromImage(CanvasBitmap)
@@ -247,8 +240,6 @@ Public Class MainForm
     End Sub
 
     Private Sub ClearGraph()
-        Dim StartPoint As New System.Drawing.Point
-
         Canvas = Graphics.FromImage(CanvasBitmap)
         Canvas.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
@@ -276,13 +267,11 @@ Public Class MainForm
 
     Private Function CalculateEquivalentTime() As Double
         Dim g As Double
-        Dim time As Double
         g = radius * w ^ 2
         ' Fall time from rest through h under constant g is sqrt(2h/g). With h = 1.7 and g ≈
         ' 9.806, this is ≈ 0.589 s. With ω = 0, g is 0 and the result is infinite. The body then
         ' never reaches the rim, and the run continues until Stop is pressed.
-        time = Math.Sqrt(2 * initialHeight / g)
-        Return time
+        Return Math.Sqrt(2 * initialHeight / g)
     End Function
 
 End Class
