@@ -48,10 +48,10 @@ Public Class MainForm
     ''' </summary>
     Private Sub SetDefaultOptions()
         'set default numericupdowns
-        UpDowndt.Value = CDec(dt)
-        UpDownY0.Value = CDec(initialHeight)
-        UpDownRadius.Value = CDec(radius)
-        UpDownOmega.Value = CDec(w)
+        UpDowndt.Value = dt
+        UpDownY0.Value = initialHeight
+        UpDownRadius.Value = radius
+        UpDownOmega.Value = w
 
     End Sub
 
