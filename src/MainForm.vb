@@ -135,7 +135,7 @@ Public Class MainForm
     End Sub
 
     Private Sub ProcessSimulation()
-        Dim time As Integer
+        Dim stepNumber As Integer
 
         ' Stopped during the batch so ticks cannot pile up while 1000 steps are drawn. It is
         ' restarted only if the rim was not reached.
@@ -145,7 +145,7 @@ Public Class MainForm
         Canvas.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
         ' Each tick advances 1000 × dt. With dt = 0.00001, that is 0.01 s of simulated time.
-        For time = 1 To 1000
+        For stepNumber = 1 To 1000
             'work out next positions
             nextX = CalculateNextX()
             nextY = CalculateNextY()
